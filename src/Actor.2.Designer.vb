@@ -1,0 +1,61 @@
+Partial Class Actor
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadROMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents LevelsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestLevelsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IngameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StalfosBossRoom121ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsefulLinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GSCentralActorHackingThreadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeldasSecretOcarinaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeldaChaosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents QuitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActorListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZorasDomainLJJToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadROMToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActorListToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LevelsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestLevelsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StalfosBossRoom121ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IngameToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZorasFountainLJJToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents defaults As System.Windows.Forms.Button
+    Friend WithEvents WebLinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GSCentralActorHackingThreadToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeldasSecretOcarinaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZeldaChaosToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoadROMToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LevelsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestLevelsToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IngameToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StalfosBossRoom121ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZorasFountainLJJToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActorListToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SutaruObsolete123DarkLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BambooGrassTest117BoonuruTheScarecrowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LakeHyliaWarpPadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents savebox As System.Windows.Forms.Button
+    Friend WithEvents HyruleFieldDrawbridgeChainsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZorasDomainSquareSignpostToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FishingPondToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LonLonRanchCrateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TempleOfTimeWarpPadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class
