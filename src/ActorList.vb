@@ -1,0 +1,3 @@
+Public Class ActorList
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Fixes
+
+End Class

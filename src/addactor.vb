@@ -1,0 +1,3 @@
+Public Class addactor
+
+End Class

@@ -1,0 +1,3 @@
+Public Class aphelp
+
+End Class

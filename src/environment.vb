@@ -1,0 +1,3 @@
+Public Class environment
+
+End Class
