@@ -128,6 +128,10 @@ Private Sub defaults_Click(ByVal sender As System.Object, ByVal e As System.Even
                     FilePut(1, Hex2("0000"), &H3515041)
                     FilePut(1, Hex2("013B"), &H3515045)
                     FilePut(1, Hex2("0000"), &H3515053)
+                ElseIf Label1.Text = "Test Map (118): Ocarina Pedestal" Then
+                    FilePut(1, Hex2("0068"), &H35B7011)
+                    FilePut(1, Hex2("006E"), &H35B7015)
+                    FilePut(1, Hex2("0000"), &H35B7023)
                 End If
             End If
         Catch ex As Exception

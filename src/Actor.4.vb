@@ -25,12 +25,12 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2AFB0AE))
             FileGet(1, actorvar1, CInt(&H2AFB0BB))
             FileGet(1, actorvar2, CInt(&H2AFB0BC))
-            ' Hex gives uppercase digits with no leading zero for each byte. For example, bytes
-            ' &H01 and &H2F become "1" and "2F", which are joined as "12F" before zerofill sees
-            ' them.
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            ' Hex gives uppercase digits with no leading zero, so the low byte is padded to two
+            ' digits. For example, bytes &H01 and &H05 become "1" and "05", which are joined as
+            ' "105" before zerofill sees them.
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         ' This runs whether or not the file was opened above, so file number 1 is always released
         ' when the handler ends.
@@ -49,9 +49,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2D03066))
             FileGet(1, actorvar1, CInt(&H2D03073))
             FileGet(1, actorvar2, CInt(&H2D03074))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -68,9 +68,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2801102))
             FileGet(1, actorvar1, CInt(&H280108F))
             FileGet(1, actorvar2, CInt(&H2801090))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -85,9 +85,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H28DF436))
             FileGet(1, actorvar1, CInt(&H28DF443))
             FileGet(1, actorvar2, CInt(&H28DF444))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -102,9 +102,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H292111A))
             FileGet(1, actorvar1, CInt(&H2921127))
             FileGet(1, actorvar2, CInt(&H2921128))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -122,9 +122,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H3345046))
             FileGet(1, actorvar1, CInt(&H334504F))
             FileGet(1, actorvar2, CInt(&H3345050))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -139,9 +139,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2D91206))
             FileGet(1, actorvar1, CInt(&H2D91213))
             FileGet(1, actorvar2, CInt(&H2D91214))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -157,9 +157,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2A01072))
             FileGet(1, actorvar1, CInt(&H2A0107F))
             FileGet(1, actorvar2, CInt(&H2A01080))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -174,9 +174,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2B4F096))
             FileGet(1, actorvar1, CInt(&H2B4F0A3))
             FileGet(1, actorvar2, CInt(&H2B4F0A4))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -191,9 +191,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2A7C1CA))
             FileGet(1, actorvar1, CInt(&H2A7C1D7))
             FileGet(1, actorvar2, CInt(&H2A7C1D8))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -208,9 +208,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H2AC62F6))
             FileGet(1, actorvar1, CInt(&H2AC6303))
             FileGet(1, actorvar2, CInt(&H2AC6304))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -219,17 +219,17 @@ Partial Public Class Actor
         Label1.Text = "Desert Colossus: Warp Pad"
         If OpenFileDialog1.FileName.Length > 0 And retrieve = True Then
             FileOpen(1, OpenFileDialog1.FileName, OpenMode.Binary, OpenAccess.Default)
-            ' These six positions are the same as in the Goron City handler above, so both presets
-            ' show the same bytes from the image.
-            FileGet(1, actorgr1, CInt(&H2AC605D))
-            FileGet(1, actorgr2, CInt(&H2AC605E))
-            FileGet(1, actorno1, CInt(&H2AC62F5))
-            FileGet(1, actorno2, CInt(&H2AC62F6))
-            FileGet(1, actorvar1, CInt(&H2AC6303))
-            FileGet(1, actorvar2, CInt(&H2AC6304))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            ' These six positions are the ones Save Changes and Default Actor write for Desert
+            ' Colossus.
+            FileGet(1, actorgr1, CInt(&H29BE067))
+            FileGet(1, actorgr2, CInt(&H29BE068))
+            FileGet(1, actorno1, CInt(&H29BE135))
+            FileGet(1, actorno2, CInt(&H29BE136))
+            FileGet(1, actorvar1, CInt(&H29BE143))
+            FileGet(1, actorvar2, CInt(&H29BE144))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -248,9 +248,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H29051EE))
             FileGet(1, actorvar1, CInt(&H29051FB))
             FileGet(1, actorvar2, CInt(&H29051FC))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -265,9 +265,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H295B16E))
             FileGet(1, actorvar1, CInt(&H295B17B))
             FileGet(1, actorvar2, CInt(&H295B17C))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -284,9 +284,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, CInt(&H32AA0E2))
             FileGet(1, actorvar1, CInt(&H32AA0EF))
             FileGet(1, actorvar2, CInt(&H32AA0F0))
-            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub

@@ -17,9 +17,9 @@ Partial Public Class Actor
             FileGet(1, actorvar2, &H2F520C4)
             ' The first byte of each pair is printed first, so the text reads as a big-endian
             ' 16-bit value.
-            TextBox1.Text = ZEGlobalFuncs.zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = ZEGlobalFuncs.zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = ZEGlobalFuncs.zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = ZEGlobalFuncs.zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = ZEGlobalFuncs.zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = ZEGlobalFuncs.zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub
@@ -36,9 +36,9 @@ Partial Public Class Actor
             FileGet(1, actorno2, &H1FD005E)
             FileGet(1, actorvar1, &H1FD006B)
             FileGet(1, actorvar2, &H1FD006C)
-            TextBox1.Text = ZEGlobalFuncs.zerofill(Hex(actorno1) & Hex(actorno2))
-            TextBox2.Text = ZEGlobalFuncs.zerofill(Hex(actorgr1) & Hex(actorgr2))
-            TextBox3.Text = ZEGlobalFuncs.zerofill(Hex(actorvar1) & Hex(actorvar2))
+            TextBox1.Text = ZEGlobalFuncs.zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+            TextBox2.Text = ZEGlobalFuncs.zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+            TextBox3.Text = ZEGlobalFuncs.zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
         End If
         FileClose(1)
     End Sub

@@ -234,9 +234,9 @@ Partial Public Class Actor
                 FileGet(1, actorvar2, &H2794FF4)
                 ' Each value is two bytes, high byte first. Hex adds no leading zero, so bytes 00
                 ' and 32 give "0" & "32" = "032" before zerofill.
-                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
             End If
             Label1.Text = "Pre Stalfos Boss Room (120): Stalfos"
             FileClose(1)
@@ -275,9 +275,9 @@ Partial Public Class Actor
                 FileGet(1, actorno2, &H3515046)
                 FileGet(1, actorvar1, &H3515053)
                 FileGet(1, actorvar2, &H3515054)
-                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
             End If
             Label1.Text = "Strongbox Warp (116): Arwing"
             FileClose(1)
@@ -316,9 +316,9 @@ Partial Public Class Actor
                 FileGet(1, actorno2, &H35B7016)
                 FileGet(1, actorvar1, &H35B7023)
                 FileGet(1, actorvar2, &H35B7024)
-                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2))
-                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2))
-                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2))
+                TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
+                TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
+                TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
             End If
             Label1.Text = "Test Map (118): Ocarina Pedestal"
             FileClose(1)

@@ -5,6 +5,7 @@ Public Class LauncherTests
     Sub LauncherButtonsOpenTheirWindowsAndQuickReplaceShowsTheDefaults()
         UI.Run(Sub()
                    File.Delete(Path.Combine(UI.Dir, "quickadd.txt"))
+                   MyProject.Forms.Actor = Nothing
                    Dim launcher = MyProject.Forms.main
                    launcher.Show()
                    launcher.OK_Button.PerformClick()
