@@ -653,7 +653,7 @@ Partial Class axes
         'axes
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(591, 290)
         Me.Controls.Add(Me.Button7)
         Me.Controls.Add(Me.PictureBox2)

@@ -486,7 +486,7 @@ Public Class axes
         End If
         ' The empty check comes first because comparing "" to a number would fail its conversion.
         ' The empty case sets "20", and TextChanged then sets valueA.
-        If TextBox1.Text >= 32767 Then
+        If TextBox1.Text > 32767 - 20 Then
             valueA = 32767
             TextBox1.Text = valueA
             Exit Sub
@@ -502,7 +502,7 @@ Public Class axes
             Exit Sub
         End If
         ' The empty check must stay above this comparison for the same reason as in Button3.
-        If TextBox1.Text <= -32768 Then
+        If TextBox1.Text < -32768 + 20 Then
             valueA = -32768
             TextBox1.Text = valueA
             Exit Sub
@@ -765,7 +765,7 @@ Public Class axes
         End If
         ' The Link height buttons follow the same rules as the actor height buttons: a step of 20,
         ' clamped to the Short range.
-        If TextBox2.Text >= 32767 Then
+        If TextBox2.Text > 32767 - 20 Then
             valueL = 32767
             TextBox2.Text = valueL
             Exit Sub
@@ -780,7 +780,7 @@ Public Class axes
             TextBox2.Text = "-20"
             Exit Sub
         End If
-        If TextBox2.Text <= -32768 Then
+        If TextBox2.Text < -32768 + 20 Then
             valueL = -32768
             TextBox2.Text = valueL
             Exit Sub

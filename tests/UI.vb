@@ -26,6 +26,11 @@ Module UI
             uithread.SetApartmentState(ApartmentState.STA)
             uithread.IsBackground = True
             uithread.Start()
+            ' Ends the UI thread before the runner exits, so that shutdown doesn't wait on it.
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                work.CompleteAdding()
+                                                                uithread.Join(5000)
+                                                            End Sub
         End If
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
@@ -95,6 +100,13 @@ Module UI
             fs.Position = position - 1
             fs.Write(bytes, 0, bytes.Length)
         End Using
+    End Sub
+
+    ''' <summary>Presses a key on a form, as its KeyDown event gets it.</summary>
+    Sub Press(ByVal form As Form, ByVal key As Keys, Optional ByVal times As Integer = 1)
+        For i = 1 To times
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, New Object() {New KeyEventArgs(key)})
+        Next
     End Sub
 
     ''' <summary>Picks a file in an open-file dialog: sets its name and raises FileOk.</summary>
