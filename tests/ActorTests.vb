@@ -4,12 +4,9 @@ Imports Project1.My
 Public Class ActorTests
     ''' <summary>A new Actor Replacement window opened from the launcher, with the retrieve setting given.</summary>
     Private Function OpenActor(ByVal retrieve As String) As Actor
-        MyProject.Forms.Actor = Nothing
         Dim ini As New iniwriter(Path.Combine(UI.Dir, "zeldaedit.ini"))
         ini.WriteString("settings", "retrieverominfo", retrieve)
-        MyProject.Forms.main.Show()
-        MyProject.Forms.main.OK_Button.PerformClick()
-        Return MyProject.Forms.Actor
+        Return UI.OpenActor()
     End Function
 
     Private Function LoadedActor(ByVal retrieve As String, ByVal rom As String) As Actor

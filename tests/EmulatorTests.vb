@@ -5,11 +5,9 @@ Public Class EmulatorTests
     Private ReadOnly ini As String = Path.Combine(UI.Dir, "zeldaedit.ini")
 
     Private Function LoadedActor(ByVal rom As String) As Actor
-        MyProject.Forms.Actor = Nothing
-        MyProject.Forms.main.Show()
-        MyProject.Forms.main.OK_Button.PerformClick()
-        UI.Choose(MyProject.Forms.Actor.OpenFileDialog1, rom)
-        Return MyProject.Forms.Actor
+        Dim a = UI.OpenActor()
+        UI.Choose(a.OpenFileDialog1, rom)
+        Return a
     End Function
 
     <Fact>

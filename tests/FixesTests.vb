@@ -6,12 +6,9 @@ Public Class FixesTests
     Sub PatchedLevelsShowTheirDefaultActorInActorReplacement()
         UI.Run(Sub()
                    Dim rom = UI.MakeRom("fixes.z64", &H80, &H37)
-                   MyProject.Forms.Actor = Nothing
                    MyProject.Forms.Fixes = Nothing
                    Call New iniwriter(Path.Combine(UI.Dir, "zeldaedit.ini")).WriteString("settings", "retrieverominfo", "true")
-                   MyProject.Forms.main.Show()
-                   MyProject.Forms.main.OK_Button.PerformClick()
-                   Dim a = MyProject.Forms.Actor
+                   Dim a = UI.OpenActor()
                    UI.Choose(a.OpenFileDialog1, rom)
                    MyProject.Forms.main.Cancel_Button.PerformClick()
                    Dim f = MyProject.Forms.Fixes

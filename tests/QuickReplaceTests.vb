@@ -6,10 +6,7 @@ Public Class QuickReplaceTests
     ''' <summary>A new Actor Replacement window with the default database.</summary>
     Private Function OpenActor() As Actor
         File.Delete(Path.Combine(UI.Dir, "quickadd.txt"))
-        MyProject.Forms.Actor = Nothing
-        MyProject.Forms.main.Show()
-        MyProject.Forms.main.OK_Button.PerformClick()
-        Return MyProject.Forms.Actor
+        Return UI.OpenActor()
     End Function
 
     <Fact>

@@ -109,6 +109,14 @@ Module UI
         Next
     End Sub
 
+    ''' <summary>A new Actor Replacement window, opened with the launcher's button.</summary>
+    Function OpenActor() As Project1.Actor
+        Project1.My.MyProject.Forms.Actor = Nothing
+        Project1.My.MyProject.Forms.main.Show()
+        Project1.My.MyProject.Forms.main.OK_Button.PerformClick()
+        Return Project1.My.MyProject.Forms.Actor
+    End Function
+
     ''' <summary>Picks a file in an open-file dialog: sets its name and raises FileOk.</summary>
     Sub Choose(ByVal dialog As OpenFileDialog, ByVal file As String)
         dialog.FileName = file
