@@ -40,7 +40,7 @@ Partial Class ActorList
         Me.Controls.Add(Me.TextBox1)
         Me.MaximizeBox = False
         Me.Name = "ActorList"
-        Me.Text = "Zelda Edit - Actor List"
+        Me.Text = "Actor List"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

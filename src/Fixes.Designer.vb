@@ -71,7 +71,7 @@ Partial Class Fixes
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "Fixes"
-        Me.Text = "Zelda Edit - ROM Fixes"
+        Me.Text = "ROM Fixes"
         Me.ResumeLayout(False)
 
     End Sub

@@ -127,7 +127,7 @@ Partial Class addactor
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "addactor"
-        Me.Text = "Zelda Edit - Add to Quick Replace"
+        Me.Text = "Add to Quick Replace"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

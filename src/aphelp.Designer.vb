@@ -47,7 +47,7 @@ Partial Class aphelp
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "aphelp"
-        Me.Text = "Zelda Edit - Actor Positioner Help"
+        Me.Text = "Actor Positioner Help"
         Me.ResumeLayout(False)
 
     End Sub

@@ -29,7 +29,7 @@ Partial Class environment
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.Name = "environment"
-        Me.Text = "Zelda Edit - Environment Modifier"
+        Me.Text = "Environment Modifier"
         Me.ResumeLayout(False)
 
     End Sub
