@@ -21,17 +21,20 @@ Module UI
     End Property
 
     Sub Run(ByVal body As Action)
-        If uithread Is Nothing Then
-            uithread = New Thread(AddressOf Pump)
-            uithread.SetApartmentState(ApartmentState.STA)
-            uithread.IsBackground = True
-            uithread.Start()
-            ' Ends the UI thread before the runner exits, so that shutdown doesn't wait on it.
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
-                                                                work.CompleteAdding()
-                                                                uithread.Join(5000)
-                                                            End Sub
-        End If
+        ' Test classes run in parallel: only the first one starts the UI thread.
+        SyncLock work
+            If uithread Is Nothing Then
+                uithread = New Thread(AddressOf Pump)
+                uithread.SetApartmentState(ApartmentState.STA)
+                uithread.IsBackground = True
+                uithread.Start()
+                ' Ends the UI thread before the runner exits, so that shutdown doesn't wait on it.
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                    work.CompleteAdding()
+                                                                    uithread.Join(5000)
+                                                                End Sub
+            End If
+        End SyncLock
         Dim failure As Exception = Nothing
         Using done As New ManualResetEventSlim()
             work.Add(Sub()
@@ -109,11 +112,15 @@ Module UI
         Next
     End Sub
 
-    ''' <summary>A new Actor Replacement window, opened with the launcher's button.</summary>
+    ''' <summary>
+    ''' A new Actor Replacement window, opened with the launcher's button. The message that the
+    ''' first opening on a clean checkout shows (creating quickadd.txt) is not counted.
+    ''' </summary>
     Function OpenActor() As Project1.Actor
         Project1.My.MyProject.Forms.Actor = Nothing
         Project1.My.MyProject.Forms.main.Show()
         Project1.My.MyProject.Forms.main.OK_Button.PerformClick()
+        Messages.Clear()
         Return Project1.My.MyProject.Forms.Actor
     End Function
 
