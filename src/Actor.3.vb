@@ -51,7 +51,7 @@ Private Sub defaults_Click(ByVal sender As System.Object, ByVal e As System.Even
                 ElseIf Label1.Text = "Hyrule Field: Drawbridge Chains" Then
                     FilePut(1, Hex2("004A"), &H2801101)
                     FilePut(1, Hex2("002F"), &H2801081)
-                    FilePut(1, Hex2("0000"), &H280108F)
+                    FilePut(1, Hex2("0000"), &H280110F)
                 ElseIf Label1.Text = "Zora's Domain: Square Signpost" Then
                     FilePut(1, Hex2("012F"), &H292105D)
                     FilePut(1, Hex2("0141"), &H2921119)
@@ -59,7 +59,7 @@ Private Sub defaults_Click(ByVal sender As System.Object, ByVal e As System.Even
                 ElseIf Label1.Text = "Fishing Pond: Clerk and Fish" Then
                     FilePut(1, Hex2("015B"), &H3345041)
                     FilePut(1, Hex2("00FE"), &H3345045)
-                    FilePut(1, Hex2("0000"), &H334504F)
+                    FilePut(1, Hex2("0000"), &H3345053)
                 ElseIf Label1.Text = "Lon-Lon Ranch: Crate" Then
                     FilePut(1, Hex2("0170"), &H2D9107F)
                     FilePut(1, Hex2("01A0"), &H2D91205)

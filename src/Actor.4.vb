@@ -60,14 +60,14 @@ Partial Public Class Actor
         Label1.Text = "Hyrule Field: Drawbridge Chains"
         If OpenFileDialog1.FileName.Length > 0 And retrieve = True Then
             FileOpen(1, OpenFileDialog1.FileName, OpenMode.Binary, OpenAccess.Default)
-            ' Here the variable bytes come before the number bytes in the file, at &H280108F
+            ' Here the group bytes come before the number bytes in the file, at &H2801081
             ' against &H2801101. The display order in the boxes stays number, group, variable.
             FileGet(1, actorgr1, CInt(&H2801081))
             FileGet(1, actorgr2, CInt(&H2801082))
             FileGet(1, actorno1, CInt(&H2801101))
             FileGet(1, actorno2, CInt(&H2801102))
-            FileGet(1, actorvar1, CInt(&H280108F))
-            FileGet(1, actorvar2, CInt(&H2801090))
+            FileGet(1, actorvar1, CInt(&H280110F))
+            FileGet(1, actorvar2, CInt(&H2801110))
             TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
             TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
             TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))
@@ -120,8 +120,8 @@ Partial Public Class Actor
             FileGet(1, actorgr2, CInt(&H3345042))
             FileGet(1, actorno1, CInt(&H3345045))
             FileGet(1, actorno2, CInt(&H3345046))
-            FileGet(1, actorvar1, CInt(&H334504F))
-            FileGet(1, actorvar2, CInt(&H3345050))
+            FileGet(1, actorvar1, CInt(&H3345053))
+            FileGet(1, actorvar2, CInt(&H3345054))
             TextBox1.Text = zerofill(Hex(actorno1) & Hex(actorno2).PadLeft(2, "0"c))
             TextBox2.Text = zerofill(Hex(actorgr1) & Hex(actorgr2).PadLeft(2, "0"c))
             TextBox3.Text = zerofill(Hex(actorvar1) & Hex(actorvar2).PadLeft(2, "0"c))

@@ -192,14 +192,13 @@ Partial Public Class Actor
             Else
                 FilePut(1, Hex2(TextBox3.Text), 43012603)
             End If
-            ' This level writes the Number first, and its Variable lies 14 bytes after the Group
-            ' (41947265 + 14 = 41947279) rather than after the Number.
+            ' This level writes the Number first.
             FilePut(1, Hex2(TextBox1.Text), 41947393)
             FilePut(1, Hex2(TextBox2.Text), 41947265)
             If TextBox3.Text = "" Then
-                FilePut(1, Hex2("0000"), 41947279)
+                FilePut(1, Hex2("0000"), 41947407)
             Else
-                FilePut(1, Hex2(TextBox3.Text), 41947279)
+                FilePut(1, Hex2(TextBox3.Text), 41947407)
             End If
             FilePut(1, Hex2(TextBox2.Text), 43126877)
             FilePut(1, Hex2(TextBox1.Text), 43127065)
@@ -210,11 +209,10 @@ Partial Public Class Actor
             End If
             FilePut(1, Hex2(TextBox2.Text), 53760065)
             FilePut(1, Hex2(TextBox1.Text), 53760069)
-            ' Here the Variable is 10 bytes after the Number (53760069 + 10 = 53760079), not 14.
             If TextBox3.Text = "" Then
-                FilePut(1, Hex2("0000"), 53760079)
+                FilePut(1, Hex2("0000"), 53760083)
             Else
-                FilePut(1, Hex2(TextBox3.Text), 53760079)
+                FilePut(1, Hex2(TextBox3.Text), 53760083)
             End If
             FilePut(1, Hex2(TextBox2.Text), 47779967)
             FilePut(1, Hex2(TextBox1.Text), 47780357)

@@ -48,7 +48,7 @@ Partial Public Class Actor
             'Snowhead BOSS - Gibdo 20
             FilePut(1, Hex2("004A"), &H2801101)
             FilePut(1, Hex2("002F"), &H2801081)
-            FilePut(1, Hex2("0000"), &H280108F)
+            FilePut(1, Hex2("0000"), &H280110F)
 
             'Snowhead Boss Room - Talon 14
             FilePut(1, Hex2("012F"), &H292105D)
@@ -58,7 +58,7 @@ Partial Public Class Actor
             'Stalfos BOSS gif - Pig 109
             FilePut(1, Hex2("015B"), &H3345041)
             FilePut(1, Hex2("00FE"), &H3345045)
-            FilePut(1, Hex2("0000"), &H334504F)
+            FilePut(1, Hex2("0000"), &H3345053)
 
             'Inside Tree - Epona from Ingo 101
             FilePut(1, Hex2("0170"), &H2D9107F)

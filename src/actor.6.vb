@@ -76,15 +76,13 @@ Partial Public Class Actor
                     End If
                 ElseIf Label1.Text = "Hyrule Field: Drawbridge Chains" Then
                     ' Here the number is written before the group. The order does not matter
-                    ' because every FilePut gives its own position. In this branch the variable is
-                    ' &HE past the group offset (&H2801081 + &HE = &H280108F), not past the number
-                    ' offset.
+                    ' because every FilePut gives its own position.
                     FilePut(1, Hex2(TextBox1.Text), &H2801101)
                     FilePut(1, Hex2(TextBox2.Text), &H2801081)
                     If TextBox3.Text = "" Then
-                        FilePut(1, Hex2("0000"), &H280108F)
+                        FilePut(1, Hex2("0000"), &H280110F)
                     Else
-                        FilePut(1, Hex2(TextBox3.Text), &H280108F)
+                        FilePut(1, Hex2(TextBox3.Text), &H280110F)
                     End If
                 ElseIf Label1.Text = "Zora's Domain: Square Signpost" Then
                     FilePut(1, Hex2(TextBox2.Text), &H292105D)
@@ -97,12 +95,10 @@ Partial Public Class Actor
                 ElseIf Label1.Text = "Fishing Pond: Clerk and Fish" Then
                     FilePut(1, Hex2(TextBox2.Text), &H3345041)
                     FilePut(1, Hex2(TextBox1.Text), &H3345045)
-                    ' Here the variable is &HA past the actor number (&H3345045 + &HA =
-                    ' &H334504F), not &HE as in most branches.
                     If TextBox3.Text = "" Then
-                        FilePut(1, Hex2("0000"), &H334504F)
+                        FilePut(1, Hex2("0000"), &H3345053)
                     Else
-                        FilePut(1, Hex2(TextBox3.Text), &H334504F)
+                        FilePut(1, Hex2(TextBox3.Text), &H3345053)
                     End If
                     'Begin Version 2 Actor List
                 ElseIf Label1.Text = "Lon-Lon Ranch: Crate" Then

@@ -87,14 +87,23 @@ Public Class ActorTests
     Sub LevelsReadNumberGroupAndVariableWithTheLowBytePadded()
         UI.Run(Sub()
                    Dim rom = UI.MakeRom("levels.z64", &H80, &H37)
-                   ' Fishing Pond: group at &H3345041, number at &H3345045, variable at &H334504F.
+                   ' Fishing Pond: group at &H3345041, number at &H3345045, variable 14 bytes after
+                   ' the number at &H3345053, not the rotation bytes before it.
                    UI.WriteAt(rom, &H3345041, 1, 5)
                    UI.WriteAt(rom, &H3345045, 0, &HFE)
-                   UI.WriteAt(rom, &H334504F, &H10, 2)
+                   UI.WriteAt(rom, &H334504F, &HAA, &HAA)
+                   UI.WriteAt(rom, &H3345053, &H10, 2)
                    Dim a = LoadedActor("true", rom)
                    a.FishingPondToolStripMenuItem.PerformClick()
                    Assert.Equal("Fishing Pond: Clerk and Fish", a.Label1.Text)
                    Assert.Equal({"00FE", "0105", "1002"}, {a.TextBox1.Text, a.TextBox2.Text, a.TextBox3.Text})
+                   ' Hyrule Field: group at &H2801081, number at &H2801101, variable at &H280110F.
+                   UI.WriteAt(rom, &H2801081, 0, &H2F)
+                   UI.WriteAt(rom, &H280108F, &HBB, &HBB)
+                   UI.WriteAt(rom, &H2801101, 0, &H4A)
+                   UI.WriteAt(rom, &H280110F, 0, 3)
+                   a.HyruleFieldDrawbridgeChainsToolStripMenuItem.PerformClick()
+                   Assert.Equal({"004A", "002F", "0003"}, {a.TextBox1.Text, a.TextBox2.Text, a.TextBox3.Text})
                    ' Great Fairy's Fountain (Actor.5.vb) and Strongbox Warp (Actorhide.vb) pad the same way.
                    UI.WriteAt(rom, &H2F520B5, 1, 5)
                    a.GreatFairysFountain1GreatFairyToolStripMenuItem.PerformClick()
@@ -148,6 +157,14 @@ Public Class ActorTests
                    Assert.Equal("00AF", UI.ReadAt(rom, &H2B58043, 2))
                    Assert.Equal("0105", UI.ReadAt(rom, &H2B58051, 2))
                    Assert.Equal("0000", UI.ReadAt(rom, &H2B5805F, 2))
+                   ' The variable goes 14 bytes after the number in Fishing Pond and Hyrule Field too.
+                   a.TextBox3.Text = "0007"
+                   a.FishingPondToolStripMenuItem.PerformClick()
+                   a.savebox.PerformClick()
+                   Assert.Equal("00AF010500000007", UI.ReadAt(rom, &H3345041, 2) & UI.ReadAt(rom, &H3345045, 2) & UI.ReadAt(rom, &H334504F, 2) & UI.ReadAt(rom, &H3345053, 2))
+                   a.HyruleFieldDrawbridgeChainsToolStripMenuItem.PerformClick()
+                   a.savebox.PerformClick()
+                   Assert.Equal("00AF010500000007", UI.ReadAt(rom, &H2801081, 2) & UI.ReadAt(rom, &H2801101, 2) & UI.ReadAt(rom, &H280108F, 2) & UI.ReadAt(rom, &H280110F, 2))
                End Sub)
     End Sub
 
@@ -176,12 +193,18 @@ Public Class ActorTests
     Sub DefaultActorRestoresTheChosenLevelIncludingTestMap()
         UI.Run(Sub()
                    Dim rom = UI.MakeRom("default.z64", &H80, &H37)
+                   UI.WriteAt(rom, &H280110F, &H12, &H34)
+                   UI.WriteAt(rom, &H3345053, &H12, &H34)
                    Dim a = LoadedActor("false", rom)
                    a.HyruleFieldDrawbridgeChainsToolStripMenuItem.PerformClick()
                    a.defaults.PerformClick()
                    Assert.Contains("set back to default successfully", UI.LastMessage())
                    Assert.Equal("004A", UI.ReadAt(rom, &H2801101, 2))
                    Assert.Equal("002F", UI.ReadAt(rom, &H2801081, 2))
+                   Assert.Equal("0000", UI.ReadAt(rom, &H280110F, 2))
+                   a.FishingPondToolStripMenuItem.PerformClick()
+                   a.defaults.PerformClick()
+                   Assert.Equal("015B00FE0000", UI.ReadAt(rom, &H3345041, 2) & UI.ReadAt(rom, &H3345045, 2) & UI.ReadAt(rom, &H3345053, 2))
                    UI.WriteAt(rom, &H35B6FD1, 22)
                    a.TestMap118OcarinaPedestalToolStripMenuItem.PerformClick()
                    a.defaults.PerformClick()
@@ -202,8 +225,11 @@ Public Class ActorTests
                    ' The first and the last level of the list: Stalfos Boss Room and Test Map.
                    Assert.Equal("00AF01050003", UI.ReadAt(rom, 41570369, 2) & UI.ReadAt(rom, 41570373, 2) & UI.ReadAt(rom, 41570387, 2))
                    Assert.Equal("00AF01050003", UI.ReadAt(rom, 56324113, 2) & UI.ReadAt(rom, 56324117, 2) & UI.ReadAt(rom, 56324131, 2))
+                   ' Hyrule Field and Fishing Pond: the variable 14 bytes after the number.
+                   Assert.Equal("0003000000030000", UI.ReadAt(rom, &H280110F, 2) & UI.ReadAt(rom, &H280108F, 2) & UI.ReadAt(rom, &H3345053, 2) & UI.ReadAt(rom, &H334504F, 2))
                    a.Button3.PerformClick()
                    Assert.Contains("set back to default successfully", UI.LastMessage())
+                   Assert.Equal("00000000", UI.ReadAt(rom, &H280110F, 2) & UI.ReadAt(rom, &H3345053, 2))
                    Assert.Equal("0048005D0000", UI.ReadAt(rom, &H27A5041, 2) & UI.ReadAt(rom, &H27A5045, 2) & UI.ReadAt(rom, &H27A5053, 2))
                    Assert.Equal("0068006E0000", UI.ReadAt(rom, &H35B7011, 2) & UI.ReadAt(rom, &H35B7015, 2) & UI.ReadAt(rom, &H35B7023, 2))
                End Sub)
