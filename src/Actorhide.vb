@@ -173,8 +173,9 @@ Partial Public Class Actor
             If path = "" Then
                 Dialog1.Show()
             Else
-                ' The ROM path is passed as the only argument, preceded by a space.
-                System.Diagnostics.Process.Start(path, " " & OpenFileDialog1.FileName)
+                ' The ROM path is wrapped in quotes so that paths with spaces reach the program as
+                ' one argument.
+                System.Diagnostics.Process.Start(path, " """ & OpenFileDialog1.FileName & """")
             End If
         Catch ex As Exception
             Dialog1.Show()

@@ -36,7 +36,8 @@ Public Class EmulatorTests
     <Fact>
     Sub BothToolsStartTheEmulatorWithTheLoadedRom()
         Dim log = Path.Combine(UI.Dir, "pj64.log")
-        Dim rom = UI.MakeRom("emurun.z64", &H80, &H37)
+        ' A path with a space reaches the emulator as one argument.
+        Dim rom = UI.MakeRom("emu run.z64", &H80, &H37)
         UI.Run(Sub()
                    File.Delete(log)
                    Call New iniwriter(ini).WriteString("settings", "pj64path", Path.Combine(UI.Dir, "pj64"))
