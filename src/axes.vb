@@ -105,12 +105,16 @@ Public Class axes
             Label12.Text = "0000"
             PictureBox7.Image = linkr
         End If
-        ' The actor's edge flags are re-armed so it can move in every direction from the reset
-        ' spot.
+        ' The actor's and Link's edge flags are re-armed so both can move in every direction from
+        ' the reset spot.
         worku = True
         workl = True
         workr = True
         workd = True
+        workuL = True
+        worklL = True
+        workrL = True
+        workdL = True
         Call Fill()
     End Sub
     Private Sub LoadROMToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadROMToolStripMenuItem1.Click
@@ -269,7 +273,7 @@ Public Class axes
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
-        Dim ex As IO.IOException
+        Dim ex As Exception
 
 
         Dim button As Object = Nothing
@@ -686,7 +690,7 @@ Public Class axes
                 workr = True
             End If
             If workl = False Then
-                workr = True
+                workl = True
             End If
             If workd = True Then
                 PictureBox2.Location = New System.Drawing.Point(PictureBox2.Location.X, PictureBox2.Location.Y + 2)
