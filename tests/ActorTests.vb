@@ -104,7 +104,7 @@ Public Class ActorTests
                    UI.WriteAt(rom, &H280110F, 0, 3)
                    a.HyruleFieldDrawbridgeChainsToolStripMenuItem.PerformClick()
                    Assert.Equal({"004A", "002F", "0003"}, {a.TextBox1.Text, a.TextBox2.Text, a.TextBox3.Text})
-                   ' Great Fairy's Fountain (Actor.5.vb) and Strongbox Warp (Actorhide.vb) pad the same way.
+                   ' Great Fairy's Fountain (Actor.PresetsAndActorList.vb) and Strongbox Warp (Actor.DefaultForAllAndPatchedLevels.vb) pad the same way.
                    UI.WriteAt(rom, &H2F520B5, 1, 5)
                    a.GreatFairysFountain1GreatFairyToolStripMenuItem.PerformClick()
                    Assert.Equal("0105", a.TextBox1.Text)
