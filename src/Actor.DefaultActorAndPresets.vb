@@ -146,7 +146,7 @@ Private Sub defaults_Click(ByVal sender As System.Object, ByVal e As System.Even
         FileClose(1)
         ' This message shows whenever no exception occurred, including when the label matched no
         ' branch.
-        MessageBox.Show(Label1.Text & " set back to default successfully.", Label1.Text & "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Label1.Text & " set back to default successfully.", Label1.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         GC.Collect()
         Exit Sub

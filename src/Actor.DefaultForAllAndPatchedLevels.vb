@@ -153,7 +153,7 @@ Partial Public Class Actor
         Catch ex As Exception
             ' If a write fails partway, the blocks written before it stay in the ROM. Only the
             ' file is closed.
-            MsgBox("Error Number '" & Err.Number.ToString & "'  has occured: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "RDP IS HUNG UP!!!! OH MY GOD!!!!")
+            MsgBox("Error Number '" & Err.Number & "'  has occured: " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "RDP IS HUNG UP!!!! OH MY GOD!!!!")
             FileClose(1)
             Exit Sub
         End Try

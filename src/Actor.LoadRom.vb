@@ -14,7 +14,7 @@ Partial Public Class Actor
             ' 68,100,000 bytes is rejected whatever its first bytes are; both limits themselves
             ' pass.
             If LOF(1) < 65000000 Or LOF(1) > 68100000 Then
-                MsgBox("This file is an N64 ROM, but is not the Debug ROM. Aborting Load.", MsgBoxStyle.OkOnly, OpenFileDialog1.FileName & "")
+                MsgBox("This file is an N64 ROM, but is not the Debug ROM. Aborting Load.", MsgBoxStyle.OkOnly, OpenFileDialog1.FileName)
                 ' Once any ROM has been accepted, good stays True, so a rejected pick only
                 ' restores the dialog's FileName to workname and leaves the controls as they were.
                 If good = False Then
@@ -45,7 +45,7 @@ Partial Public Class Actor
                 NaToolStripMenuItem.Text = virtualhex
                 lr.Hide()
             ElseIf endian(0) = &H37 And endian(1) = &H80 Then
-                Confirm = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName & "")
+                Confirm = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
 
 
                 ' Choosing No changes nothing here; the good check below still restores or clears
@@ -71,7 +71,7 @@ Partial Public Class Actor
                     OpenFileDialog1.FileName = workname
                 End If
             ElseIf endian(0) = &H40 And endian(1) = &H12 Then
-                ax = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName & "")
+                ax = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
 
                 If ax = vbNo Then
 
@@ -92,7 +92,7 @@ Partial Public Class Actor
                     OpenFileDialog1.FileName = workname
                 End If
             Else
-                MsgBox("This file is either not a Nintendo 64 ROM, or is corrupted. Aborting load.", MsgBoxStyle.Critical, OpenFileDialog1.FileName & "")
+                MsgBox("This file is either not a Nintendo 64 ROM, or is corrupted. Aborting load.", MsgBoxStyle.Critical, OpenFileDialog1.FileName)
                 If good = False Then
                     savebox.Enabled = False
                     defaults.Enabled = False

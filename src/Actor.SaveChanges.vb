@@ -259,7 +259,7 @@ Partial Public Class Actor
         ' This is also reached when the label matches no branch, so the success message appears
         ' even when nothing was written.
         FileClose(1)
-        MessageBox.Show(Label1.Text & " replaced successfully.", Label1.Text & "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Label1.Text & " replaced successfully.", Label1.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         GC.Collect()
     End Sub
 

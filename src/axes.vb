@@ -34,8 +34,8 @@ Public Class axes
     ''' valueA and valueL are the heights of the actor and Link. They are written as the Y
     ''' coordinate and limited to the Short range.
     ''' </summary>
-    Dim valueA As Short = "0"
-    Dim valueL As Short = "0"
+    Dim valueA As Short = 0
+    Dim valueL As Short = 0
     ''' <summary>
     ''' The settings file lives in the startup folder. It holds the recent ROM path and the emulator
     ''' path.
@@ -246,7 +246,7 @@ Public Class axes
             FileClose(1)
             Exit Sub
         End Try
-        MessageBox.Show(Label2.Text + "'s actor moved successfully", Label2.Text + "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Label2.Text + "'s actor moved successfully", Label2.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
         FileClose(1)
         GC.Collect()
     End Sub
@@ -311,7 +311,7 @@ Public Class axes
                 NaToolStripMenuItem.Text = value
                 Label6.Text = ""
             ElseIf endian(0) = 55 And endian(1) = 128 Then
-                button = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName + "")
+                button = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
                 If button = MsgBoxResult.No Then
                     'a no button click was detected through the function above.
                 ElseIf button = MsgBoxResult.Yes Then
@@ -328,7 +328,7 @@ Public Class axes
                     OpenFileDialog1.FileName = workname
                 End If
             ElseIf endian(0) = 64 And endian(1) = 18 Then
-                button = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName + "")
+                button = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
                 If button = MsgBoxResult.No Then
                     'a no button click was detected through the function above.
                 ElseIf button = MsgBoxResult.Yes Then
@@ -343,7 +343,7 @@ Public Class axes
                     OpenFileDialog1.FileName = workname
                 End If
             Else
-                MsgBox("This file is either not a Nintendo 64 ROM, or is corrupted. Aborting Load.", vbCritical, OpenFileDialog1.FileName + "")
+                MsgBox("This file is either not a Nintendo 64 ROM, or is corrupted. Aborting Load.", vbCritical, OpenFileDialog1.FileName)
                 If good = False Then
                     Button1.Enabled = False
                     Button7.Enabled = False
@@ -521,7 +521,7 @@ Public Class axes
             ' Text that is not numeric when focus leaves is reset to 0. Empty text leaves valueA
             ' unchanged.
             TextBox1.Text = "0"
-            valueA = "0"
+            valueA = 0
         Else
             valueA = TextBox1.Text
         End If
