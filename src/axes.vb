@@ -490,8 +490,8 @@ Public Class axes
         End If
         ' The empty check comes first because comparing "" to a number would fail its conversion.
         ' The empty case sets "20", and TextChanged then sets valueA.
-        If TextBox1.Text > 32767 - 20 Then
-            valueA = 32767
+        If TextBox1.Text > Short.MaxValue - 20 Then
+            valueA = Short.MaxValue
             TextBox1.Text = valueA
             Exit Sub
         End If
@@ -506,8 +506,8 @@ Public Class axes
             Exit Sub
         End If
         ' The empty check must stay above this comparison for the same reason as in Button3.
-        If TextBox1.Text < -32768 + 20 Then
-            valueA = -32768
+        If TextBox1.Text < Short.MinValue + 20 Then
+            valueA = Short.MinValue
             TextBox1.Text = valueA
             Exit Sub
         End If
@@ -537,11 +537,11 @@ Public Class axes
                 ' value.
                 valueA = TextBox1.Text
             Catch ex As Exception
-                If TextBox1.Text < -32768 Then
-                    valueA = -32768
+                If TextBox1.Text < Short.MinValue Then
+                    valueA = Short.MinValue
                     TextBox1.Text = valueA
-                ElseIf TextBox1.Text > 32767 Then
-                    valueA = 32767
+                ElseIf TextBox1.Text > Short.MaxValue Then
+                    valueA = Short.MaxValue
                     TextBox1.Text = valueA
                 End If
             End Try
@@ -769,8 +769,8 @@ Public Class axes
         End If
         ' The Link height buttons follow the same rules as the actor height buttons: a step of 20,
         ' clamped to the Short range.
-        If TextBox2.Text > 32767 - 20 Then
-            valueL = 32767
+        If TextBox2.Text > Short.MaxValue - 20 Then
+            valueL = Short.MaxValue
             TextBox2.Text = valueL
             Exit Sub
         End If
@@ -784,8 +784,8 @@ Public Class axes
             TextBox2.Text = "-20"
             Exit Sub
         End If
-        If TextBox2.Text < -32768 + 20 Then
-            valueL = -32768
+        If TextBox2.Text < Short.MinValue + 20 Then
+            valueL = Short.MinValue
             TextBox2.Text = valueL
             Exit Sub
         End If
@@ -799,11 +799,11 @@ Public Class axes
             Try
                 valueL = TextBox2.Text
             Catch ex As Exception
-                If TextBox2.Text < -32768 Then
-                    valueL = -32768
+                If TextBox2.Text < Short.MinValue Then
+                    valueL = Short.MinValue
                     TextBox2.Text = valueL
-                ElseIf TextBox2.Text > 32767 Then
-                    valueL = 32767
+                ElseIf TextBox2.Text > Short.MaxValue Then
+                    valueL = Short.MaxValue
                     TextBox2.Text = valueL
                 End If
             End Try
