@@ -26,7 +26,7 @@ Public Class axes
     Dim linku As Bitmap = My.Resources.linku
     Dim stalfos As Bitmap = My.Resources.stalfo
     Dim chest As Bitmap = My.Resources.room_119
-    Dim srd As Bitmap = My.Resources.room117_take_2_2
+    Dim bamboo As Bitmap = My.Resources.room117_take_2_2
     Dim good As Boolean
     Dim workname As String
     Dim shown As Boolean
@@ -182,7 +182,7 @@ Public Class axes
         TextBox1.Enabled = True
         TextBox1.Text = "0"
         Label12.Text = "0000"
-        PictureBox1.Image = srd
+        PictureBox1.Image = bamboo
         Label2.Text = "Bamboo Grass Test (117)"
         PictureBox2.Location = New System.Drawing.Point(123, 167)
         PictureBox2.Show()
@@ -306,9 +306,7 @@ Public Class axes
                 ' The path is written to the ini file and read back, so the menu shows what was
                 ' stored.
                 inifile.WriteString("settings", "recent", OpenFileDialog1.FileName)
-                Dim value As Object
-                value = inifile.GetString("settings", "recent", Nothing)
-                NaToolStripMenuItem.Text = value
+                NaToolStripMenuItem.Text = inifile.GetString("settings", "recent", Nothing)
                 Label6.Text = ""
             ElseIf endian(0) = 55 And endian(1) = 128 Then
                 button = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
@@ -387,9 +385,7 @@ Public Class axes
     End Sub
     Private Sub axes_Load(ByVal sender As System.Object, _
  ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim value As Object
-        value = inifile.GetString("settings", "recent", Nothing)
-        NaToolStripMenuItem.Text = value
+        NaToolStripMenuItem.Text = inifile.GetString("settings", "recent", Nothing)
         Label6.Show()
         z1.Text = "0000"
         x1.Text = "0000"
