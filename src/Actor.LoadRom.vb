@@ -3,8 +3,6 @@ Partial Public Class Actor
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Dim Confirm As Object
-        Dim ax As Object
-        Dim virtualhex As Object
 
         Try
             FileOpen(1, OpenFileDialog1.FileName, OpenMode.Binary)
@@ -37,12 +35,10 @@ Partial Public Class Actor
                 Button2.Enabled = True
                 Button3.Enabled = True
                 Button4.Enabled = True
-                Dim initial = OpenFileDialog1.FileName
                 ' The path is written to the ini file and read back, so the Recent menu shows what
                 ' was actually stored.
-                inifile.WriteString("settings", "recent", initial)
-                virtualhex = inifile.GetString("settings", "recent", Nothing)
-                NaToolStripMenuItem.Text = virtualhex
+                inifile.WriteString("settings", "recent", OpenFileDialog1.FileName)
+                NaToolStripMenuItem.Text = inifile.GetString("settings", "recent", Nothing)
                 lr.Hide()
             ElseIf endian(0) = &H37 And endian(1) = &H80 Then
                 Confirm = MsgBox("This file's byte order is incorrect (BACD [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
@@ -71,11 +67,11 @@ Partial Public Class Actor
                     OpenFileDialog1.FileName = workname
                 End If
             ElseIf endian(0) = &H40 And endian(1) = &H12 Then
-                ax = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
+                Confirm = MsgBox("This file's byte order is incorrect (DCBA [Doctor v64], should be ABCD [Big Endian]). Load byteswapper?", MsgBoxStyle.YesNo, OpenFileDialog1.FileName)
 
-                If ax = vbNo Then
+                If Confirm = vbNo Then
 
-                ElseIf ax = vbYes Then
+                ElseIf Confirm = vbYes Then
                     Process.Start(zedir & "/slimbswap.exe")
                     savebox.Enabled = False
                     defaults.Enabled = False

@@ -5,26 +5,26 @@ Partial Public Class Actor
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         Try
-            Dim f As XmlNode
-            Dim fs As XmlNodeList
-            Dim fxd As XmlDocument
-            fxd = New XmlDocument
+            Dim entry As XmlNode
+            Dim entries As XmlNodeList
+            Dim database As XmlDocument
+            database = New XmlDocument
             ' The database is reloaded on every selection, so edits made to quickadd.txt while the
             ' window is open are picked up without reopening it.
-            fxd.Load(zedir + "/quickadd.txt")
-            fs = fxd.SelectNodes("/family/name")
-            For Each f In fs
-                Dim actor As Object
-                actor = f.Attributes.GetNamedItem("actor").Value
+            database.Load(zedir + "/quickadd.txt")
+            entries = database.SelectNodes("/family/name")
+            For Each entry In entries
+                Dim actorname As Object
+                actorname = entry.Attributes.GetNamedItem("actor").Value
                 ' Items are listed as "index. name", so the name starts at character 4 for indexes
                 ' 0-9 ("0. "), 5 for 10-99 and 6 for 100-999. Entries past 999 never match. If two
                 ' entries share a name, the last one wins.
-                If actor = Mid(ListBox1.SelectedItem, 4) Or actor = Mid(ListBox1.SelectedItem, 5) Or actor = Mid(ListBox1.SelectedItem, 6) Then
+                If actorname = Mid(ListBox1.SelectedItem, 4) Or actorname = Mid(ListBox1.SelectedItem, 5) Or actorname = Mid(ListBox1.SelectedItem, 6) Then
                     ' The first three child nodes of a name entry fill Number, Group and Variable
                     ' in that order, so the database must keep that child order.
-                    TextBox1.Text = f.ChildNodes.Item(0).InnerText
-                    TextBox2.Text = f.ChildNodes.Item(1).InnerText
-                    TextBox3.Text = f.ChildNodes.Item(2).InnerText
+                    TextBox1.Text = entry.ChildNodes.Item(0).InnerText
+                    TextBox2.Text = entry.ChildNodes.Item(1).InnerText
+                    TextBox3.Text = entry.ChildNodes.Item(2).InnerText
                 End If
             Next
         Catch ex As Exception
@@ -70,18 +70,14 @@ Partial Public Class Actor
 
     Private Sub Actor_Load_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim recently As Object
             ' The stored "recent" value becomes the menu item's caption.
-            recently = inifile.GetString("settings", "recent", Nothing)
-            NaToolStripMenuItem.Text = recently
-            Dim noneexist As Object
+            NaToolStripMenuItem.Text = inifile.GetString("settings", "recent", Nothing)
             If System.IO.File.Exists(zedir + "/quickadd.txt") Then
             Else
                 MsgBox("Couldn't load user defined actor database. Creating default database.", MsgBoxStyle.OkOnly, "File Access Error.")
-                noneexist = System.IO.File.Create(zedir + "/quickadd.txt")
                 ' The handle from File.Create must be closed before the StreamWriter opens the
                 ' same path.
-                noneexist.Close()
+                System.IO.File.Create(zedir + "/quickadd.txt").Close()
                 Dim replacer As StreamWriter
                 replacer = New StreamWriter(zedir + "/quickadd.txt")
                 ' The embedded default database replaces the empty file, so the load below always
@@ -89,20 +85,20 @@ Partial Public Class Actor
                 replacer.Write(My.Resources.quickadd)
                 replacer.Close()
             End If
-            Dim fileReader As XmlDocument
-            fileReader = New XmlDocument()
-            fileReader.Load(zedir + "/quickadd.txt")
-            Dim fileList As XmlNodeList
-            fileList = fileReader.SelectNodes("/family/name")
+            Dim database As XmlDocument
+            database = New XmlDocument()
+            database.Load(zedir + "/quickadd.txt")
+            Dim entries As XmlNodeList
+            entries = database.SelectNodes("/family/name")
 
-            Dim oneFile As XmlNode
+            Dim entry As XmlNode
 
-            For Each oneFile In fileList
-                Dim actor As Object
-                actor = oneFile.Attributes.GetNamedItem("actor").Value
+            For Each entry In entries
+                Dim actorname As Object
+                actorname = entry.Attributes.GetNamedItem("actor").Value
                 ' Numbering comes from the current item count, so the first entry is "0. " and the
                 ' prefix length grows with the index.
-                ListBox1.Items.Add((ListBox1.Items.Count) & ". " & actor)
+                ListBox1.Items.Add((ListBox1.Items.Count) & ". " & actorname)
             Next
             Dim retrieved As Object
             retrieved = inifile.GetString("settings", "retrieverominfo", Nothing)

@@ -12,15 +12,15 @@ Public Class addactor
             Exit Sub
         End If
         Try
-            Dim fxd As New XmlDocument
-            fxd.Load(zedir + "/quickadd.txt")
-            Dim entry As XmlElement = fxd.CreateElement("name")
+            Dim database As New XmlDocument
+            database.Load(zedir + "/quickadd.txt")
+            Dim entry As XmlElement = database.CreateElement("name")
             entry.SetAttribute("actor", TextBox4.Text)
-            entry.AppendChild(fxd.CreateElement("number")).InnerText = TextBox1.Text
-            entry.AppendChild(fxd.CreateElement("group")).InnerText = TextBox2.Text
-            entry.AppendChild(fxd.CreateElement("variable")).InnerText = TextBox3.Text
-            fxd.DocumentElement.AppendChild(entry)
-            fxd.Save(zedir + "/quickadd.txt")
+            entry.AppendChild(database.CreateElement("number")).InnerText = TextBox1.Text
+            entry.AppendChild(database.CreateElement("group")).InnerText = TextBox2.Text
+            entry.AppendChild(database.CreateElement("variable")).InnerText = TextBox3.Text
+            database.DocumentElement.AppendChild(entry)
+            database.Save(zedir + "/quickadd.txt")
             Actor.ListBox1.Items.Add((Actor.ListBox1.Items.Count) & ". " & TextBox4.Text)
         Catch ex As Exception
             MsgBox("Error Number '" & Err.Number & "'  has occured: " & Err.Description, MsgBoxStyle.Critical, "RDP IS HUNG UP!!!! OH MY GOD!!!!")
